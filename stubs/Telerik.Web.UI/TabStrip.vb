@@ -51,8 +51,8 @@ Public Class RadMultiPage
 
     Protected Overrides Sub RenderContents(writer As HtmlTextWriter)
         Dim views = Controls.OfType(Of RadPageView)().ToList()
-        For Each view In views
-            If views.IndexOf(view) <> SelectedIndex Then view.Style("display") = "none"
+        For index = 0 To views.Count - 1
+            If index <> SelectedIndex Then views(index).Style("display") = "none"
         Next
         MyBase.RenderContents(writer)
     End Sub
