@@ -105,7 +105,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control7() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "RadAjaxPanel1"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
@@ -113,7 +113,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control8() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "SaveButton"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
@@ -137,7 +137,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control11() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "RadAjaxPanel1"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
@@ -145,7 +145,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control12() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "SaveAddButton"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
@@ -169,7 +169,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control15() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "MainPanel"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
@@ -177,7 +177,7 @@ Public Class hosts_editfolder_aspx
     Private Function __BuildControl__control16() As AjaxUpdatedControl
         Dim ctrl As New AjaxUpdatedControl()
         ctrl.ControlID = "AllowPermissionProp"
-        ctrl.UpdatePanelRenderMode = Global.System.Web.UI.UpdatePanelRenderMode.Inline
+        ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
         Return ctrl
     End Function
 
