@@ -119,10 +119,8 @@ Public Class hosts_editfolder_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control6(ByVal collection As AjaxUpdatedControlsCollection)
-        Dim first As AjaxUpdatedControl = Me.__BuildControl__control7()
-        collection.Add(first)
-        Dim second As AjaxUpdatedControl = Me.__BuildControl__control8()
-        collection.Add(second)
+        collection.Add(Me.__BuildControl__control7())
+        collection.Add(Me.__BuildControl__control8())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -151,10 +149,8 @@ Public Class hosts_editfolder_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control10(ByVal collection As AjaxUpdatedControlsCollection)
-        Dim first As AjaxUpdatedControl = Me.__BuildControl__control11()
-        collection.Add(first)
-        Dim second As AjaxUpdatedControl = Me.__BuildControl__control12()
-        collection.Add(second)
+        collection.Add(Me.__BuildControl__control11())
+        collection.Add(Me.__BuildControl__control12())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -183,10 +179,8 @@ Public Class hosts_editfolder_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control14(ByVal collection As AjaxUpdatedControlsCollection)
-        Dim first As AjaxUpdatedControl = Me.__BuildControl__control15()
-        collection.Add(first)
-        Dim second As AjaxUpdatedControl = Me.__BuildControl__control16()
-        collection.Add(second)
+        collection.Add(Me.__BuildControl__control15())
+        collection.Add(Me.__BuildControl__control16())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -548,8 +542,7 @@ Public Class hosts_editfolder_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control24(ByVal collection As EditorCssFileCollection)
-        Dim cssFile As EditorCssFile = Me.__BuildControl__control25()
-        collection.Add(cssFile)
+        collection.Add(Me.__BuildControl__control25())
     End Sub
 
     <DebuggerNonUserCode()>
